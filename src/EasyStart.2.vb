@@ -1,10 +1,12 @@
 Partial Public Class EasyStart
     Inherits System.Windows.Forms.Form
 
-    Dim AppPath As String
-    Dim ini As WorkIni.IniReader
+    Dim AppPath As String = My.Application.Info.DirectoryPath
+    Dim ini As New WorkIni.IniReader(AppPath & "/ges.ini")
     Dim prom As String
     Dim poc As Integer
+    Dim ZvolSek As Integer
+    Dim NazevPoložky As String
 
     Friend WithEvents btnS01 As Button
     Friend WithEvents btnS02 As Button
@@ -252,7 +254,7 @@ BárBudeSe:
         ' limit raised to 850x600 before it can grow.
         Me.MaximumSize = New Size(850, 600)
         Me.Size = New Size(850, 600)
-        WebBrowser1.Url = New System.Uri(AppPath & "\help\ges\help\index.html")
+        WebBrowser1.Url = New System.Uri(AppPath & "/help/ges/help/index.html")
     End Sub
     Private Sub TabPage1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage1.Enter
         clrbg()
@@ -260,7 +262,7 @@ BárBudeSe:
         Me.Size = New Size(748, 499)
         ' Backgrounds come from the skin folder named in "change", default "gold! gold".
         ' Image.FromFile throws if that folder has no esbg.jpg.
-        TabPage1.BackgroundImage = Image.FromFile(AppPath & "\skin\" & ini.ReadString("skin", "change", "gold! gold") & "\esbg.jpg")
+        TabPage1.BackgroundImage = Image.FromFile(AppPath & "/skin/" & ini.ReadString("skin", "change", "gold! gold") & "/esbg.jpg")
         TabPage1.BackgroundImageLayout = ImageLayout.Stretch
         ' Colours are stored as colour names such as White. Color.FromName returns a colour with
         ' every component zero for an unknown name.
@@ -277,21 +279,21 @@ BárBudeSe:
         clrbg()
         Me.MaximumSize = New Size(748, 499)
         Me.Size = New Size(748, 499)
-        TabPage2.BackgroundImage = Image.FromFile(AppPath & "\skin\" & ini.ReadString("skin", "change", "gold! gold") & "\hobg.jpg")
+        TabPage2.BackgroundImage = Image.FromFile(AppPath & "/skin/" & ini.ReadString("skin", "change", "gold! gold") & "/hobg.jpg")
         TabPage2.BackgroundImageLayout = ImageLayout.Stretch
     End Sub
     Private Sub TabPage3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage3.Enter
         clrbg()
         Me.MaximumSize = New Size(748, 499)
         Me.Size = New Size(748, 499)
-        TabPage3.BackgroundImage = Image.FromFile(AppPath & "\skin\" & ini.ReadString("skin", "change", "gold! gold") & "\dnbg.jpg")
+        TabPage3.BackgroundImage = Image.FromFile(AppPath & "/skin/" & ini.ReadString("skin", "change", "gold! gold") & "/dnbg.jpg")
         TabPage3.BackgroundImageLayout = ImageLayout.Stretch
     End Sub
     Private Sub TabPage4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage4.Enter
         clrbg()
         Me.MaximumSize = New Size(748, 499)
         Me.Size = New Size(748, 499)
-        TabPage4.BackgroundImage = Image.FromFile(AppPath & "\skin\" & ini.ReadString("skin", "change", "gold! gold") & "\dnbg.jpg")
+        TabPage4.BackgroundImage = Image.FromFile(AppPath & "/skin/" & ini.ReadString("skin", "change", "gold! gold") & "/dnbg.jpg")
         TabPage4.BackgroundImageLayout = ImageLayout.Stretch
         ' Skins are listed from numbered keys 1 to 100 in section Skin. "0" means unused, so gaps
         ' are skipped and all 100 keys are always read.
@@ -310,7 +312,7 @@ novako:
         clrbg()
         Me.MaximumSize = New Size(748, 499)
         Me.Size = New Size(748, 499)
-        TabPage6.BackgroundImage = Image.FromFile(AppPath & "\skin\" & ini.ReadString("skin", "change", "gold! gold") & "\dnbg.jpg")
+        TabPage6.BackgroundImage = Image.FromFile(AppPath & "/skin/" & ini.ReadString("skin", "change", "gold! gold") & "/dnbg.jpg")
         TabPage6.BackgroundImageLayout = ImageLayout.Stretch
     End Sub
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
@@ -333,8 +335,8 @@ novako:
     End Sub
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Only the preview is loaded here. The skin is applied when Button10 is clicked.
-        If My.Computer.FileSystem.FileExists(AppPath & "\skin\" & ComboBox1.Text & "\esbg.jpg") = True Then
-            PictureBox3.Image = Image.FromFile(AppPath & "\skin\" & ComboBox1.Text & "\esbg.jpg")
+        If My.Computer.FileSystem.FileExists(AppPath & "/skin/" & ComboBox1.Text & "/esbg.jpg") = True Then
+            PictureBox3.Image = Image.FromFile(AppPath & "/skin/" & ComboBox1.Text & "/esbg.jpg")
         Else
             MsgBox("Snímek nebyl nalezen")
         End If

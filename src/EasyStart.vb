@@ -219,7 +219,7 @@ Partial Public Class EasyStart
         lbNazev.Text = "Gold! EasyStart"
         lbHod.Text = "...spouštějte jednoduše"
         tbText.Text = ""
-        PictBox.Load(AppPath & "\gesimg.jpg")
+        PictBox.Load(AppPath & "/gesimg.jpg")
         ' The total count comes from the Global group, not from any item.
         lbSta.Text = ini.ReadString("Global", "Celkem", 0)
 
@@ -257,7 +257,7 @@ Partial Public Class EasyStart
     ''' that point. The form title then replaces its heading. The start button treats only "Gold!
     ''' EasyStart" and "Gold! EasyStart 5" as nothing chosen.
     ''' </summary>
-    Private Sub EasyStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EasyStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         LoadNazvySekci()
         LoadNazvyPoložek()
@@ -399,7 +399,7 @@ Partial Public Class EasyStart
         If lbNazev.Text = "Gold! EasyStart" Or lbNazev.Text = "Gold! EasyStart 5" Then
             MsgBox("Nejprve vyberte položku.")
         Else
-            PictBox.Load(AppPath & "\n.jpg")
+            PictBox.Load(AppPath & "/n.jpg")
             PictBox.Image = Nothing
             ' The chosen name is stored before the starter window opens. The load routine reads it
             ' back on the next launch as the last choice.
