@@ -78,7 +78,7 @@ Partial Public Class EasyStart
                     ' same lookup and may prompt again.
                     tbNaz.Text = InputBox("Zadejte nový název")
                 ElseIf prom = MsgBoxResult.No Then
-                    tbNaz.Text = "" : tbEcil.Text = "" : tbEpic.Text = "" : tbEhod.Text = "" : tbEpop.Text = "" : checkbox2.Text = "Položka nenalezena" & vbNewLine & "Proběhne její vytvoření" & vbNewLine & "Překontrolujte si název, ten nelze později změnit" & vbNewLine & "Názvy delší než je políčko lze zadat, ale nebudou zobrazeny správně!"
+                    tbEcil.Text = "" : tbEpic.Text = "" : tbEhod.Text = "" : tbEpop.Text = "" : tbNaz.Text = "" : checkbox2.Text = "Položka nenalezena" & vbNewLine & "Proběhne její vytvoření" & vbNewLine & "Překontrolujte si název, ten nelze později změnit" & vbNewLine & "Názvy delší než je políčko lze zadat, ale nebudou zobrazeny správně!"
                     checkbox2.ForeColor = Color.Red
                 End If
             End If
@@ -139,10 +139,10 @@ BárBudeSe:
             label11.Text = "..."
             label11.ForeColor = Color.Black
             TextBox1.Text = ""
-            ' Resetting both spinners fires polchanger, so the label shows what occupies slot 1 of
-            ' section 1.
+            ' After both spinners are reset, the label shows what occupies slot 1 of section 1.
             NumericUpDown1.Value = 1
             NumericUpDown2.Value = 1
+            polchanger()
             Start.NotifyIcon1.ShowBalloonTip(100, "Gold! EasyStart", "Umístění položky provedeno", ToolTipIcon.Info)
         Else
             MsgBox("Nelze umístit hru, která není v databázi" & vbNewLine & "Nejprve ji vytvořte v editoru")
@@ -326,16 +326,22 @@ novako:
         polchanger()
     End Sub
     Private Sub clrbg()
+        TabPage1.BackgroundImage?.Dispose()
         TabPage1.BackgroundImage = Nothing
+        TabPage2.BackgroundImage?.Dispose()
         TabPage2.BackgroundImage = Nothing
+        TabPage3.BackgroundImage?.Dispose()
         TabPage3.BackgroundImage = Nothing
+        TabPage4.BackgroundImage?.Dispose()
         TabPage4.BackgroundImage = Nothing
         TabPage5.BackgroundImage = Nothing
+        TabPage6.BackgroundImage?.Dispose()
         TabPage6.BackgroundImage = Nothing
     End Sub
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Only the preview is loaded here. The skin is applied when Button10 is clicked.
         If My.Computer.FileSystem.FileExists(AppPath & "/skin/" & ComboBox1.Text & "/esbg.jpg") = True Then
+            PictureBox3.Image?.Dispose()
             PictureBox3.Image = Image.FromFile(AppPath & "/skin/" & ComboBox1.Text & "/esbg.jpg")
         Else
             MsgBox("Snímek nebyl nalezen")
