@@ -53,7 +53,7 @@ Partial Public Class EasyStart
     Friend WithEvents checkbox2 As System.Windows.Forms.Label
     Friend WithEvents label11 As System.Windows.Forms.Label
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbNaz.TextChanged
+    Private Sub tbNaz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbNaz.TextChanged
         ' "..." is the idle marker. Saving sets it, and this clears the fields first so the
         ' keep-or-clear prompt below does not fire for the reset.
         If tbNaz.Text = "..." Then
@@ -119,7 +119,7 @@ BárBudeSe:
             MsgBox("Cíl nebyl nalezen." & vbNewLine & "Zkontrolujte správnost cesty")
         End If
     End Sub
-    Private Sub TextBox1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         If My.Computer.FileSystem.FileExists(ini.ReadString(TextBox1.Text, "cil", "-")) = True Then
             label11.Text = "Nalezena" : label11.ForeColor = Color.Green
         ElseIf TextBox1.Text = "storno" Then
@@ -152,7 +152,7 @@ BárBudeSe:
     ''' Typing an existing name starts the countdown. An edit that no longer matches stops it and
     ''' resets the bar. An edit to another matching name keeps the progress reached so far.
     ''' </summary>
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbQuickBox.TextChanged
+    Private Sub tbQuickBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbQuickBox.TextChanged
         If My.Computer.FileSystem.FileExists(ini.ReadString(tbQuickBox.Text, "cil", "-")) = True Then
             Label8.Text = "Spouštím..."
             Timer1.Enabled = True

@@ -395,7 +395,7 @@ Partial Public Class EasyStart
     ''' The heading text is the only record of whether an item is chosen. PoložkaLoad sets it to the
     ''' item name.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnstart.Click
+    Private Sub btnstart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnstart.Click
         If lbNazev.Text = "Gold! EasyStart" Or lbNazev.Text = "Gold! EasyStart 5" Then
             MsgBox("Nejprve vyberte položku.")
         Else
