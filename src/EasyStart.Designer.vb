@@ -79,7 +79,7 @@ Partial Class EasyStart
         Me.tbEpop = New System.Windows.Forms.TextBox()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Button4 = New System.Windows.Forms.Button()
-        Me.checkbox2 = New System.Windows.Forms.Label()
+        Me.lbEstav = New System.Windows.Forms.Label()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Label21 = New System.Windows.Forms.Label()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
@@ -363,11 +363,11 @@ Partial Class EasyStart
         Me.Button4.Size = New System.Drawing.Size(40, 24)
         Me.Button4.Text = "..."
         Me.TabPage3.Controls.Add(Me.Button4)
-        'checkbox2
-        Me.checkbox2.Location = New System.Drawing.Point(140, 305)
-        Me.checkbox2.Size = New System.Drawing.Size(560, 70)
-        Me.checkbox2.Text = "..."
-        Me.TabPage3.Controls.Add(Me.checkbox2)
+        'lbEstav
+        Me.lbEstav.Location = New System.Drawing.Point(140, 305)
+        Me.lbEstav.Size = New System.Drawing.Size(560, 70)
+        Me.lbEstav.Text = "..."
+        Me.TabPage3.Controls.Add(Me.lbEstav)
         'Button5
         Me.Button5.Location = New System.Drawing.Point(140, 380)
         Me.Button5.Size = New System.Drawing.Size(150, 30)

@@ -50,24 +50,24 @@ Partial Public Class EasyStart
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents checkbox2 As System.Windows.Forms.Label
+    Friend WithEvents lbEstav As System.Windows.Forms.Label
     Friend WithEvents label11 As System.Windows.Forms.Label
 
     Private Sub tbNaz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbNaz.TextChanged
         ' "..." is the idle marker. Saving sets it, and this clears the fields first so the
         ' keep-or-clear prompt below does not fire for the reset.
         If tbNaz.Text = "..." Then
-            tbEcil.Text = "" : tbEpic.Text = "" : tbEhod.Text = "" : tbEpop.Text = "" : checkbox2.Text = "..."
+            tbEcil.Text = "" : tbEpic.Text = "" : tbEhod.Text = "" : tbEpop.Text = "" : lbEstav.Text = "..."
         End If
         ' An entry counts as existing only if its stored target file exists on disk. A missing
         ' section or key falls back to "-", which never matches a file.
         If My.Computer.FileSystem.FileExists(ini.ReadString(tbNaz.Text, "cil", "-")) = True Then
-            checkbox2.Text = "Položka nalezena" & vbNewLine & "Informace budou aktualizovány"
+            lbEstav.Text = "Položka nalezena" & vbNewLine & "Informace budou aktualizovány"
             tbEcil.Text = ini.ReadString(tbNaz.Text, "Cil", "")
             tbEpic.Text = ini.ReadString(tbNaz.Text, "Pic", "")
             tbEhod.Text = ini.ReadString(tbNaz.Text, "Hod", "")
             tbEpop.Text = ini.ReadString(tbNaz.Text, "Tex", "")
-            checkbox2.ForeColor = Color.Green
+            lbEstav.ForeColor = Color.Green
         Else
             If tbEcil.Text <> "" Or tbEhod.Text <> "" Or tbEpic.Text <> "" Or tbEpop.Text <> "" Then
                 ' Answers: Yes keeps the fields and asks for a new name. No clears everything.
@@ -78,8 +78,8 @@ Partial Public Class EasyStart
                     ' same lookup and may prompt again.
                     tbNaz.Text = InputBox("Zadejte nový název")
                 ElseIf prom = MsgBoxResult.No Then
-                    tbEcil.Text = "" : tbEpic.Text = "" : tbEhod.Text = "" : tbEpop.Text = "" : tbNaz.Text = "" : checkbox2.Text = "Položka nenalezena" & vbNewLine & "Proběhne její vytvoření" & vbNewLine & "Překontrolujte si název, ten nelze později změnit" & vbNewLine & "Názvy delší než je políčko lze zadat, ale nebudou zobrazeny správně!"
-                    checkbox2.ForeColor = Color.Red
+                    tbEcil.Text = "" : tbEpic.Text = "" : tbEhod.Text = "" : tbEpop.Text = "" : tbNaz.Text = "" : lbEstav.Text = "Položka nenalezena" & vbNewLine & "Proběhne její vytvoření" & vbNewLine & "Překontrolujte si název, ten nelze později změnit" & vbNewLine & "Názvy delší než je políčko lze zadat, ale nebudou zobrazeny správně!"
+                    lbEstav.ForeColor = Color.Red
                 End If
             End If
         End If
@@ -113,7 +113,7 @@ BárBudeSe:
             ini.Write(tbNaz.Text, "Tex", tbEpop.Text)
             ' Setting the marker resets the editor through TextChanged, ready for the next entry.
             tbNaz.Text = "..."
-            checkbox2.ForeColor = Color.Black
+            lbEstav.ForeColor = Color.Black
             Start.NotifyIcon1.ShowBalloonTip(100, "Gold! EasyStart", "Položka vytvořena", ToolTipIcon.Info)
         Else
             MsgBox("Cíl nebyl nalezen." & vbNewLine & "Zkontrolujte správnost cesty")
