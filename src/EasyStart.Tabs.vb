@@ -357,13 +357,12 @@ novakooo:
             poc = poc + 1
             prom = ini.ReadString("Skin", poc, "0")
             If prom = ComboBox1.Text Then
-                Dim area As String
                 ' Colours are read from the matching index plus a suffix. A skin at key 3 uses
                 ' "3p", "3s", "3r" and "3g", each defaulting to "black".
-                area = ini.ReadString("Skin", poc & "p", "black") : ini.Write("Skin", "chapolclr", area)
-                area = ini.ReadString("Skin", poc & "s", "black") : ini.Write("Skin", "chasekclr", area)
-                area = ini.ReadString("Skin", poc & "r", "black") : ini.Write("Skin", "chastrclr", area)
-                area = ini.ReadString("Skin", poc & "g", "black") : ini.Write("Skin", "chagesclr", area)
+                ini.Write("Skin", "chapolclr", ini.ReadString("Skin", poc & "p", "black"))
+                ini.Write("Skin", "chasekclr", ini.ReadString("Skin", poc & "s", "black"))
+                ini.Write("Skin", "chastrclr", ini.ReadString("Skin", poc & "r", "black"))
+                ini.Write("Skin", "chagesclr", ini.ReadString("Skin", poc & "g", "black"))
                 GoTo novako2
             End If
             If poc = 100 Then GoTo novako2
