@@ -1,8 +1,8 @@
 ''' <summary>
-''' One test a job of EasyStart, each on a real form and a settings file that the test writes. The
-''' game is a script that leaves the file "started" behind.
+''' What EasyStart does for its user, each test on a real form and a settings file that the test
+''' writes. The game is a script that leaves the file "started" behind.
 ''' </summary>
-Public Class JobTests
+Public Class EasyStartTests
     Implements IDisposable
 
     Private ReadOnly Folder As String = IO.Path.GetDirectoryName(GetType(EasyStart).Assembly.Location)
